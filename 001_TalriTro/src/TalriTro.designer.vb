@@ -1,0 +1,51 @@
+Partial Class TalriTro
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents _MI_D_15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_20P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_22 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_23 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_24 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_26 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_27 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_28 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_29 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_30 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_30P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_31 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_G As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_H As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_M As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Next As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Now As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Null As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_PM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Prev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_R As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_S As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_SelDt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1D_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1D_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1M_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1M_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1W_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1W_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Today As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_00 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_00P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_01 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_03 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_04 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_05 As System.Windows.Forms.ToolStripMenuItem
+End Class
