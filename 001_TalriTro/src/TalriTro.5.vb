@@ -437,6 +437,16 @@ Partial Public Class TalriTro
         End Try
     End Sub
 
+    ''' <summary>
+    ''' エラーをカレントディレクトリのログファイルに追記する。書けなくても呼び出し元へは返さない。
+    ''' </summary>
+    Private Sub _LogOut(ByVal ex As Exception)
+        Try
+            IO.File.AppendAllText("TalriTro.log", Now.ToString("yyyy/MM/dd HH:mm:ss") & " " & ex.ToString & vbCrLf)
+        Catch
+        End Try
+    End Sub
+
     Private Sub Me_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles _
         _FLP.MouseEnter, _LD_D.MouseEnter, _LD_Gen.MouseEnter, _LD_M.MouseEnter, _LD_Sep1.MouseEnter, _
         _LD_Sep2.MouseEnter, _LD_Y.MouseEnter, _LD_Yobi.MouseEnter, _LT_AM.MouseEnter, _LT_H.MouseEnter, _

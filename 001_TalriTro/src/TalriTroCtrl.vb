@@ -41,7 +41,7 @@ Partial Public Class TalriTro : Inherits System.Windows.Forms.UserControl
 #End Region
 
 #Region "Member variable"
-
+    Private JCal As New System.Globalization.JapaneseCalendar   '和暦
 #End Region
 
 #Region "Additional Events"
