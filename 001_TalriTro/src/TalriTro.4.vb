@@ -656,7 +656,13 @@ Partial Public Class TalriTro
                     _LT_AM.Text = ""
                 End If
 
-                _LT_H.Text = _CurDt.Hour.ToString("00")
+                ' In 12-hour mode hours 12 to 23 show 12 less, as _ValChg writes them and _MakeDate
+                ' reads them back with PM.
+                If _12H AndAlso _CurDt.Hour >= 12 Then
+                    _LT_H.Text = (_CurDt.Hour - 12).ToString("00")
+                Else
+                    _LT_H.Text = _CurDt.Hour.ToString("00")
+                End If
                 _LT_M.Text = _CurDt.Minute.ToString("00")
                 _LT_S.Text = _CurDt.Second.ToString("00")
             End If
