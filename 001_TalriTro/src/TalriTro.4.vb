@@ -602,6 +602,7 @@ Partial Public Class TalriTro
                 _LT_S.Text = "00"
             Else
                 If _CurGen = "西" Then
+                    _LD_Gen.Text = _CurGen
                     If _YLen = 4 Then
                         _LD_Y.Text = _CurDt.Year.ToString
                     Else
