@@ -61,8 +61,8 @@ Partial Public Class TalriTro
                 _MI_D_30P.Visible = False
             End If
             If _CurCtrl Is _LD_M Then
-                _MI_D_00P.Visible = False
-                _MI_D_10P.Visible = False
+                _MI_D_20P.Visible = False
+                _MI_D_30P.Visible = False
                 _MI_D_13.Visible = False
                 _MI_D_14.Visible = False
                 _MI_D_15.Visible = False
