@@ -340,11 +340,10 @@ Partial Public Class TalriTro
                         _CurDt = DateAdd(DateInterval.Day, -1.0#, _BaseDt)
                     End If
                 Case "_LT_AM"
+                    ' The label itself is turned by _ValChg below.
                     If _LT_AM.Text = "PM" Then
-                        _LT_AM.Text = "AM"
                         If _CurDt.Hour >= 12 Then _CurDt = DateAdd(DateInterval.Hour, -12.0#, _CurDt)
                     Else
-                        _LT_AM.Text = "PM"
                         If _CurDt.Hour < 12 Then _CurDt = DateAdd(DateInterval.Hour, 12.0#, _CurDt)
                     End If
             End Select
