@@ -27,7 +27,7 @@ Public Class Form1
     ' OzDTPのMouseEnterイベント
     '-----------------------------
     Private Sub _DTP_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles _DTP1.MouseEnter, _DTP2.MouseEnter
-        CType(sender, TalriTro.TalriTro).Focus()
+        CType(sender, TalriTro.TalriTro).Select()
     End Sub
 
     '-----------------------------
