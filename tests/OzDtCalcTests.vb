@@ -1,0 +1,78 @@
+Imports OzDtCalc
+
+Public Class OzDtCalcTests
+    Inherits UiTest
+
+    Private ReadOnly f As New Form1
+
+    Public Sub New()
+        Show(f)
+    End Sub
+
+    Private Function Figures() As String
+        Return String.Join(" ", f._UD_Y.Value, f._UD_M.Value, f._UD_D.Value, f._TB_T.Text)
+    End Function
+
+    <Fact>
+    Public Sub StartsOnToday()
+        Dim seen As String = Nothing
+        AddHandler Module1._Form1.Shown, Sub()
+                                             Dim w As Form1 = Module1._Form1
+                                             seen = String.Join(" ", w.Text, w._DTP1.Value = Today, w._DTP2.Value = Today, w._RB_Plus.Checked, w._UD_Y.Value, w._UD_M.Value, w._UD_D.Value, w._TB_T.Text)
+                                             w.Close()
+                                         End Sub
+        Module1.main()
+        Assert.Equal("OzDtCalc Ver 1.0.0 True True True 0 0 0 0", seen)
+    End Sub
+
+    <Fact>
+    Public Sub DifferenceFollowsEachChange()
+        f._DTP1.Value = New Date(2026, 12, 15)
+        f._DTP2.Value = New Date(2028, 2, 17)
+        PointAt(f._DTP2._LD_D)
+        Wheel(120)
+        Assert.Equal("1 2 3 430", Figures)
+        PointAt(f._DTP1._LD_Y)
+        Wheel(120)
+        Wheel(120)
+        Assert.Equal(New Date(2028, 2, 18), f._DTP1.Value)
+        Assert.Equal("0 0 0 0", Figures)
+    End Sub
+
+    <Fact>
+    Public Sub DifferenceBorrowsFromMonthsAndYears()
+        f._DTP1.Value = New Date(2020, 5, 10)
+        f._DTP2.Value = New Date(2023, 3, 1)
+        PointAt(f._DTP2)
+        KeyUp(Keys.Enter)
+        Assert.Equal("2 9 19 1025", Figures)
+    End Sub
+
+    <Fact>
+    Public Sub LeavingAFocusedDateShowsTheDifference()
+        f._DTP2.Value = New Date(2027, 1, 1)
+        PointAt(f._DTP2)
+        PointAt(f._DTP1)
+        Pump()
+        Assert.Equal("0 0 17 17", Figures)
+    End Sub
+
+    <Fact>
+    Public Sub CalculateAddsToTheStartOrTakesFromTheEnd()
+        f._DTP1.Value = New Date(2023, 1, 31)
+        f._UD_Y.Value = 1
+        f._UD_M.Value = 1
+        f._UD_D.Value = 1
+        f._B_Do.PerformClick()
+        Assert.Equal(New Date(2024, 3, 1), f._DTP2.Value)
+        Assert.Equal("395", f._TB_T.Text)
+        f._RB_Minus.Checked = True
+        f._DTP2.Value = New Date(2024, 3, 31)
+        f._B_Do.PerformClick()
+        Assert.Equal(New Date(2023, 2, 27), f._DTP1.Value)
+        Assert.Equal("398", f._TB_T.Text)
+        f._UD_M.Text = "x"
+        f._B_Do.PerformClick()
+        Assert.Equal({New Date(2023, 2, 27), New Date(2024, 3, 31)}, {f._DTP1.Value, f._DTP2.Value})
+    End Sub
+End Class
