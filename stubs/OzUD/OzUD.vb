@@ -37,4 +37,13 @@ Public Class OzUD
     ''' right-aligned.
     ''' </summary>
     Public Shadows Property TextAlign As HorizontalAlignment
+
+    ''' <summary>
+    ''' Mono's NumericUpDown keeps ChangingText set when the text it writes is the one already
+    ''' shown, and then takes the next typed number for its own text, so Value missed it.
+    ''' </summary>
+    Protected Overrides Sub UpdateEditText()
+        MyBase.UpdateEditText()
+        ChangingText = False
+    End Sub
 End Class
