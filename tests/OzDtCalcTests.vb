@@ -57,22 +57,32 @@ Public Class OzDtCalcTests
         Assert.Equal("0 0 17 17", Figures)
     End Sub
 
+    ''' <summary>Selects the box's text and types over it, as a user does.</summary>
+    Private Sub Type(ByVal box As Control, ByVal text As String)
+        Click(box)
+        PumpUntil(Function() box.ContainsFocus)
+        Process.Start("xdotool", "key End shift+Home").WaitForExit()
+        Process.Start("xdotool", If(text = "", "key BackSpace", "type " & text)).WaitForExit()
+        PumpUntil(Function() box.Text = text)
+    End Sub
+
     <Fact>
     Public Sub CalculateAddsToTheStartOrTakesFromTheEnd()
         f._DTP1.Value = New Date(2023, 1, 31)
-        f._UD_Y.Value = 1
-        f._UD_M.Value = 1
-        f._UD_D.Value = 1
-        f._B_Do.PerformClick()
+        f._DTP2.Value = f._DTP1.Value
+        Type(f._UD_Y, "1")
+        Type(f._UD_M, "1")
+        Type(f._UD_D, "1")
+        Click(f._B_Do)
         Assert.Equal(New Date(2024, 3, 1), f._DTP2.Value)
         Assert.Equal("395", f._TB_T.Text)
-        f._RB_Minus.Checked = True
+        Click(f._RB_Minus)
         f._DTP2.Value = New Date(2024, 3, 31)
-        f._B_Do.PerformClick()
+        Click(f._B_Do)
         Assert.Equal(New Date(2023, 2, 27), f._DTP1.Value)
         Assert.Equal("398", f._TB_T.Text)
-        f._UD_M.Text = "x"
-        f._B_Do.PerformClick()
+        Type(f._UD_M, "")
+        Click(f._B_Do)
         Assert.Equal({New Date(2023, 2, 27), New Date(2024, 3, 31)}, {f._DTP1.Value, f._DTP2.Value})
     End Sub
 End Class

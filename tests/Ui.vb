@@ -35,18 +35,33 @@ Public MustInherit Class UiTest
         Next
     End Sub
 
+    ''' <summary>Lets the application handle what the X server sends until the condition holds, or two seconds pass.</summary>
+    Protected Shared Sub PumpUntil(ByVal done As Func(Of Boolean))
+        For i As Integer = 1 To 20
+            Pump()
+            If done() Then Exit Sub
+        Next
+    End Sub
+
+    Private Shared Function Middle(ByVal ctl As Control) As Point
+        Return If(ctl Is Nothing, Point.Empty, ctl.PointToScreen(New Point(ctl.Width \ 2, ctl.Height \ 2)))
+    End Function
+
     ''' <summary>Moves the pointer onto the middle of the control, or into the screen's corner.</summary>
     Protected Shared Sub PointAt(ByVal ctl As Control)
-        Cursor.Position = If(ctl Is Nothing, Point.Empty, ctl.PointToScreen(New Point(ctl.Width \ 2, ctl.Height \ 2)))
+        Cursor.Position = Middle(ctl)
         Send(&H200, 0)  'WM_MOUSEMOVE
     End Sub
 
     ''' <summary>A real click on the middle of the control: left, or right with button 3.</summary>
     Protected Shared Sub Click(ByVal ctl As Control, Optional ByVal button As Integer = 1)
-        PointAt(ctl)
+        Process.Start("xdotool", String.Format("mousemove {0} {1}", Middle(ctl).X, Middle(ctl).Y)).WaitForExit()
+        Send(&H200, 0)  'WM_MOUSEMOVE
+        Pump()
         Process.Start("xdotool", "click " & button).WaitForExit()
         Pump()
     End Sub
+
 
     Protected Shared Sub KeyUp(ByVal key As Keys)
         Send(&H101, key)
