@@ -39,13 +39,26 @@ Public Class OzDtCalcTests
         Assert.Equal("0 0 0 0", Figures)
     End Sub
 
-    <Fact>
-    Public Sub DifferenceBorrowsFromMonthsAndYears()
-        f._DTP1.Value = New Date(2020, 5, 10)
-        f._DTP2.Value = New Date(2023, 3, 1)
+    ''' <summary>Sets both dates and presses Enter over the end, which raises its ValueChanged.</summary>
+    Private Function Difference(ByVal start As Date, ByVal [end] As Date) As String
+        f._DTP1.Value = start
+        f._DTP2.Value = [end]
         PointAt(f._DTP2)
         KeyUp(Keys.Enter)
-        Assert.Equal("2 9 19 1025", Figures)
+        Return Figures()
+    End Function
+
+    <Fact>
+    Public Sub DifferenceBorrowsFromMonthsAndYears()
+        Assert.Equal("2 9 19 1025", Difference(New Date(2020, 5, 10), New Date(2023, 3, 1)))
+    End Sub
+
+    ''' <summary>A start day missing from the end's month or year counts as 計算 with ＋ adds.</summary>
+    <Fact>
+    Public Sub DifferenceFromAMonthEnd()
+        Assert.Equal("0 1 15 46", Difference(New Date(2026, 12, 31), New Date(2027, 2, 15)))
+        Assert.Equal("0 2 15 74", Difference(New Date(2027, 1, 31), New Date(2027, 4, 15)))
+        Assert.Equal("1 0 1 366", Difference(New Date(2024, 2, 29), New Date(2025, 3, 1)))
     End Sub
 
     <Fact>

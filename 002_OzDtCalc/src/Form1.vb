@@ -108,13 +108,13 @@ Public Class Form1
 
             '-------------------------------------------------------------------------
             ' ② 月数（月差）をデータ日数設定
-            TO_BASE_Date = DateValue(TO_Date.Year.ToString & "/" & FROM_Date.Month.ToString & "/" & FROM_Date.Day.ToString)
+            TO_BASE_Date = DateAdd(DateInterval.Year, _UD_Y.Value, FROM_Date.Date)
             ' DateDiff counts year boundaries, so a year comes off when the anniversary in TO's
             ' year is still ahead. Example: 2020/5/10 to 2023/3/1 gives 3, but base 2023/5/10 is
-            ' later, so 2 years from 2022/5/10. FROM's month and day must exist in TO's year, or
-            ' DateValue throws and the Catch keeps the values set so far.
+            ' later, so 2 years from 2022/5/10. The base is FROM plus the years with DateAdd, as
+            ' 計算 adds them, so FROM's 2/29 stands as 2/28 in a common year.
             If TO_BASE_Date > TO_Date Then
-                TO_BASE_Date = DateAdd(DateInterval.Year, -1, TO_BASE_Date)
+                TO_BASE_Date = DateAdd(DateInterval.Year, _UD_Y.Value - 1, FROM_Date.Date)
                 _UD_Y.Value -= 1
             End If
             ' This counts month boundaries only; step 3 takes one off when TO's day is before
@@ -127,12 +127,12 @@ Public Class Form1
 
             '-------------------------------------------------------------------------
             ' ③ 日数（日差）をデータ日数設定
-            TO_BASE_Date = DateValue(TO_Date.Year.ToString & "/" & TO_Date.Month.ToString & "/" & FROM_Date.Day.ToString)
+            TO_BASE_Date = DateAdd(DateInterval.Month, _UD_M.Value, DateAdd(DateInterval.Year, _UD_Y.Value, FROM_Date.Date))
             ' Example continued: months is 10, base 2023/3/10 is after 2023/3/1, so it moves to
-            ' 2023/2/10, months becomes 9 and days 19. A FROM day missing from TO's month (31 in
-            ' April) makes DateValue throw as in step 2.
+            ' 2023/2/10, months becomes 9 and days 19. The base adds the months after the years,
+            ' as 計算 does, so 1/31 to 4/15 gives base 4/30, then 3/31, 2 months and 15 days.
             If TO_BASE_Date > TO_Date Then
-                TO_BASE_Date = DateAdd(DateInterval.Month, -1, TO_BASE_Date)
+                TO_BASE_Date = DateAdd(DateInterval.Month, _UD_M.Value - 1, DateAdd(DateInterval.Year, _UD_Y.Value, FROM_Date.Date))
                 _UD_M.Value -= 1
                 If _UD_M.Value = -1 Then
                     _UD_Y.Value -= 1
