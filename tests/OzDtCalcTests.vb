@@ -94,8 +94,10 @@ Public Class OzDtCalcTests
         Click(f._B_Do)
         Assert.Equal(New Date(2023, 2, 27), f._DTP1.Value)
         Assert.Equal("398", f._TB_T.Text)
+        ' With the month box emptied and still in focus, 計算 leaves both dates as they are.
+        f._DTP2.Value = New Date(2024, 4, 30)
         Type(f._UD_M, "")
-        Click(f._B_Do)
-        Assert.Equal({New Date(2023, 2, 27), New Date(2024, 3, 31)}, {f._DTP1.Value, f._DTP2.Value})
+        f._B_Do.PerformClick()
+        Assert.Equal({New Date(2023, 2, 27), New Date(2024, 4, 30)}, {f._DTP1.Value, f._DTP2.Value})
     End Sub
 End Class
