@@ -70,9 +70,9 @@ Partial Public Class TalriTro
                                         _CurGen = "明"
                                 End Select
                                 _LD_Gen.Text = _CurGen
-                                ' Picking 西 or 平 resets the date to today. Every other era,
-                                ' including 令 here, resets it to _NullDate.
-                                If _CurGen = "西" OrElse _CurGen = "平" Then
+                                ' Picking 西, 平 or 令 resets the date to today, as the letter
+                                ' keys and the wheel do. Every other era resets it to _NullDate.
+                                If _CurGen = "西" OrElse _CurGen = "平" OrElse _CurGen = "令" Then
                                     _CurDt = Today
                                 Else
                                     _CurDt = _NullDate
@@ -148,7 +148,7 @@ Partial Public Class TalriTro
                                         _CurGen = "令"
                                 End Select
                                 _LD_Gen.Text = _CurGen
-                                If _CurGen = "西" OrElse _CurGen = "平" Then
+                                If _CurGen = "西" OrElse _CurGen = "平" OrElse _CurGen = "令" Then
                                     _CurDt = Today
                                 Else
                                     _CurDt = _NullDate
@@ -317,8 +317,8 @@ Partial Public Class TalriTro
                         End Select
                     End If
                     _LD_Gen.Text = _CurGen
-                    ' Unlike the arrow keys, the wheel also gives 令 today's date, but only when
-                    ' today is on or after the date written here.
+                    ' As with the arrow keys, 令 gets today's date, here only when today is on or
+                    ' after the date written here.
                     If _CurGen = "西" OrElse (Today >= DateValue("2019/05/01") AndAlso _CurGen = "令") OrElse _CurGen = "平" Then
                         _CurDt = Today
                     Else
