@@ -133,7 +133,7 @@ Partial Public Class TalriTro
             _HoliDCol = value
 
             ' This checks only the holiday list, so a Sunday is coloured black here until
-            ' _MakeDate runs.
+            ' _SetVal or _MakeDate runs.
             If _HoliDCol AndAlso _HoliD.ContainsKey(_CurDt.Date) Then
                 _LD_Yobi.ForeColor = Color.Red
             Else
@@ -627,6 +627,17 @@ Partial Public Class TalriTro
                 ' "ddd" gives the abbreviated day name of the current culture.
                 _LD_Yobi.Text = _CurDt.ToString("ddd")
 
+                '土日と祝日の色（_MakeDate と同じ）
+                If _HoliDCol AndAlso (_HoliD.ContainsKey(_CurDt.Date) OrElse _CurDt.DayOfWeek = DayOfWeek.Sunday) Then
+                    _LD_Yobi.ForeColor = Color.Red
+
+                ElseIf _HoliDCol AndAlso _CurDt.DayOfWeek = DayOfWeek.Saturday Then
+                    _LD_Yobi.ForeColor = Color.Blue
+
+                Else
+                    _LD_Yobi.ForeColor = Color.Black
+                End If
+
                 _LT_Plus.Text = ""
                 If _EnbPls Then
                     ' The date part is compared with _BaseDt including its time. With the default
@@ -786,9 +797,10 @@ Partial Public Class TalriTro
 
                 ' The era is taken again from the resulting date, so a year past the end of an era
                 ' moves into the next one. For example, 平成 31/05/01 gives 2019/05/01, which shows
-                ' as 令和 01.
+                ' as 令和 01, mark and year alike.
                 If _CurGen <> "西" Then
                     _CurGen = _GetGen(_CurDt)
+                    _LD_Gen.Text = _CurGen
                     _LD_Y.Text = _GetNen(_CurDt).ToString("00")
                 End If
 
