@@ -177,10 +177,12 @@ Partial Public Class TalriTro
 
     ''' <summary>
     ''' The item list is cleared and a new calendar item is added on every opening. Only one
-    ''' calendar item is ever present, and it carries the only DateSelected handler.
+    ''' calendar item is ever present, and it carries the only DateSelected handler; the one
+    ''' before it is disposed with its calendar.
     ''' </summary>
     Private Sub _CMS_Cal_Opening(sender As Object, e As CancelEventArgs) Handles _CMS_Cal.Opening
         Try
+            If _CMS_Cal.Items.Count > 0 Then _CMS_Cal.Items(0).Dispose()
             _CMS_Cal.Items.Clear()
             Dim TSCal As New _ToolStripCalendar
             AddHandler TSCal.DateSelected, AddressOf _MCal_DateSelected
