@@ -73,6 +73,9 @@ Public Class TalriTroTests
         Assert.False(t._LD_M.Font.Bold)
         KeyUp(Keys.Enter)
         Assert.Equal(3, changed)
+        ' S starts 昭和 at its year 0, 1925/01/01, which the mark and the year show as 大 14.
+        KeyUp(Keys.S)
+        Assert.Equal("大 14 " & New Date(1925, 1, 1), t._LD_Gen.Text & " " & t._LD_Y.Text & " " & t.Value)
         KeyUp(Keys.G)
         Assert.Equal("西 2026", t._LD_Gen.Text & " " & t._LD_Y.Text)
         KeyUp(Keys.N)
@@ -95,6 +98,13 @@ Public Class TalriTroTests
         Click(t._LD_Gen)
         KeyUp(Keys.Up)
         Assert.Equal("西 2026", t._LD_Gen.Text & " " & t._LD_Y.Text)
+        ' 令 from either side gives today, as R and the wheel do.
+        KeyUp(Keys.Down)
+        Assert.Equal("令 " & Today, t._LD_Gen.Text & " " & t.Value)
+        t.Value = New Date(2019, 4, 30)
+        KeyUp(Keys.Up)
+        Assert.Equal("令 " & Today, t._LD_Gen.Text & " " & t.Value)
+        KeyUp(Keys.Up)
         KeyUp(Keys.Up)
         Assert.Equal("明 00", t._LD_Gen.Text & " " & t._LD_Y.Text)
         Click(t._LT_Plus)
