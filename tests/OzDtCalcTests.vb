@@ -53,6 +53,22 @@ Public Class OzDtCalcTests
         Assert.Equal("2 9 19 1025", Difference(New Date(2020, 5, 10), New Date(2023, 3, 1)))
     End Sub
 
+    ''' <summary>More years than the year box holds: the failure is told in a message box, which is closed here.</summary>
+    <Fact>
+    Public Sub DifferenceTooLongForTheYearBoxIsTold()
+        Dim told As String = Nothing
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler closer.Tick, Sub()
+                                    For Each w As Form In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot f).ToList
+                                        told = w.Text
+                                        w.Close()
+                                    Next
+                                End Sub
+        Assert.Equal("0 0 0 0", Difference(New Date(1911, 1, 1), New Date(2026, 12, 15)))
+        closer.Dispose()
+        Assert.Equal(f.Text, told)
+    End Sub
+
     ''' <summary>A start day missing from the end's month or year counts as 計算 with ＋ adds.</summary>
     <Fact>
     Public Sub DifferenceFromAMonthEnd()

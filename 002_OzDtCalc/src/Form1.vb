@@ -151,6 +151,8 @@ Public Class Form1
             _TB_T.Text = DateDiff(DateInterval.Day, FROM_Date, TO_Date).ToString
 
         Catch ex As Exception
+            ' 計算できなかったことを知らせる（年数が年ＵＤの上限を超えた時など）
+            MessageBox.Show(ex.Message, Me.Text)
 
         Finally
             ' 2重起動防止を解除（_nop=False）
