@@ -1,3 +1,11 @@
+Imports Microsoft.VisualBasic
+Imports System
+Imports System.Drawing.Design
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports System.Windows.Forms.Design
+Imports System.Resources
+
 Partial Public Class TalriTro
     Inherits System.Windows.Forms.UserControl
 
@@ -1271,6 +1279,172 @@ Partial Public Class TalriTro
 
     End Sub
 
+#End Region
+
+#Region "Components"
+    ''' <summary>
+    ''' These fields are declared WithEvents, so any method with a Handles clause naming one is
+    ''' attached when the field is assigned and detached from the old object when it is reassigned.
+    ''' Setting a field to Nothing silently stops its handlers from running.
+    ''' </summary>
+    Friend WithEvents _LD_D As System.Windows.Forms.Label
+    Friend WithEvents _LD_Gen As System.Windows.Forms.Label
+    Friend WithEvents _LD_M As System.Windows.Forms.Label
+    Friend WithEvents _LD_Sep1 As System.Windows.Forms.Label
+    Friend WithEvents _LD_Sep2 As System.Windows.Forms.Label
+    Friend WithEvents _LD_Y As System.Windows.Forms.Label
+    Friend WithEvents _LD_Yobi As System.Windows.Forms.Label
+    Friend WithEvents _LT_AM As System.Windows.Forms.Label
+    Friend WithEvents _LT_H As System.Windows.Forms.Label
+    Friend WithEvents _LT_M As System.Windows.Forms.Label
+    Friend WithEvents _LT_Plus As System.Windows.Forms.Label
+    Friend WithEvents _LT_S As System.Windows.Forms.Label
+    Friend WithEvents _LT_Sep1 As System.Windows.Forms.Label
+    Friend WithEvents _LT_Sep2 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Friend lets any code in the assembly reassign these menu items. Doing so moves
+    ''' Handles-clause handlers to the new item, but the old item stays in whatever collection holds
+    ''' it.
+    ''' </summary>
+    Friend WithEvents _MI_Add_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Add_10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Add_1D_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Add_1D_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Add_1M_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Add_1M_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Add_1W_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Add_1W_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_AM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_00P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_01 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_03 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_04 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_05 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_06 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_07 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_08 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_09 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_10P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_20P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_22 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_23 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_24 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_26 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_27 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_28 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_29 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_30 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_30P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_D_31 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_G As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_H As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_M As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Next As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Now As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Null As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_PM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Prev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_R As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_S As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_SelDt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1D_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1D_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1M_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1M_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1W_CV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Sub_1W_TD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Today As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_00 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_00P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_01 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_03 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_04 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_05 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_06 As ToolStripMenuItem
+    Friend WithEvents _MI_T_07 As ToolStripMenuItem
+    Friend WithEvents _MI_T_08 As ToolStripMenuItem
+    Friend WithEvents _MI_T_09 As ToolStripMenuItem
+    Friend WithEvents _MI_T_10 As ToolStripMenuItem
+    Friend WithEvents _MI_T_10P As ToolStripMenuItem
+    Friend WithEvents _MI_T_11 As ToolStripMenuItem
+    Friend WithEvents _MI_T_12 As ToolStripMenuItem
+    Friend WithEvents _MI_T_13 As ToolStripMenuItem
+    Friend WithEvents _MI_T_14 As ToolStripMenuItem
+    Friend WithEvents _MI_T_15 As ToolStripMenuItem
+    Friend WithEvents _MI_T_16 As ToolStripMenuItem
+    Friend WithEvents _MI_T_17 As ToolStripMenuItem
+    Friend WithEvents _MI_T_18 As ToolStripMenuItem
+    Friend WithEvents _MI_T_19 As ToolStripMenuItem
+    Friend WithEvents _MI_T_20 As ToolStripMenuItem
+    Friend WithEvents _MI_T_20P As ToolStripMenuItem
+    Friend WithEvents _MI_T_21 As ToolStripMenuItem
+    Friend WithEvents _MI_T_22 As ToolStripMenuItem
+    Friend WithEvents _MI_T_23 As ToolStripMenuItem
+    Friend WithEvents _MI_T_24 As ToolStripMenuItem
+    Friend WithEvents _MI_T_25 As ToolStripMenuItem
+    Friend WithEvents _MI_T_26 As ToolStripMenuItem
+    Friend WithEvents _MI_T_27 As ToolStripMenuItem
+    Friend WithEvents _MI_T_28 As ToolStripMenuItem
+    Friend WithEvents _MI_T_29 As ToolStripMenuItem
+    Friend WithEvents _MI_T_30 As ToolStripMenuItem
+    Friend WithEvents _MI_T_30P As ToolStripMenuItem
+    Friend WithEvents _MI_T_31 As ToolStripMenuItem
+    Friend WithEvents _MI_T_32 As ToolStripMenuItem
+    Friend WithEvents _MI_T_33 As ToolStripMenuItem
+    Friend WithEvents _MI_T_34 As ToolStripMenuItem
+    Friend WithEvents _MI_T_35 As ToolStripMenuItem
+    Friend WithEvents _MI_T_36 As ToolStripMenuItem
+    Friend WithEvents _MI_T_37 As ToolStripMenuItem
+    Friend WithEvents _MI_T_38 As ToolStripMenuItem
+    Friend WithEvents _MI_T_39 As ToolStripMenuItem
+    Friend WithEvents _MI_T_40 As ToolStripMenuItem
+    Friend WithEvents _MI_T_40P As ToolStripMenuItem
+    Friend WithEvents _MI_T_41 As ToolStripMenuItem
+    Friend WithEvents _MI_T_42 As ToolStripMenuItem
+    Friend WithEvents _MI_T_43 As ToolStripMenuItem
+    Friend WithEvents _MI_T_44 As ToolStripMenuItem
+    Friend WithEvents _MI_T_45 As ToolStripMenuItem
+    Friend WithEvents _MI_T_46 As ToolStripMenuItem
+    Friend WithEvents _MI_T_47 As ToolStripMenuItem
+    Friend WithEvents _MI_T_48 As ToolStripMenuItem
+    Friend WithEvents _MI_T_49 As ToolStripMenuItem
+
+    Friend WithEvents _MI_T_50 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_50P As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_51 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_52 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_53 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_54 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_55 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_56 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_57 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_58 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_T_59 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _MI_Zero As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _Sep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _Sep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _Sep3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _Sep4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _Sep5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _TT As System.Windows.Forms.ToolTip
 #End Region
 
 End Class
