@@ -51,11 +51,11 @@ Partial Public Class TalriTro
         Try
             Dim _sz As SizeF
             Dim _Y2Hikaku_w As Integer
-            Dim _YHikaku_w As Integer
+            Dim _GenHikaku_w As Integer
+            Dim _Hikaku_w As Integer
             Dim _Sep_w As Integer
-            Dim _PlusHikaku_w As Integer
             Dim _TSep_w As Integer
-            Dim _YHikaku_h As Integer
+            Dim _GenHikaku_h As Integer
             ' The bitmap exists only to get a Graphics for MeasureString; its size does not limit
             ' the measurement beyond the 100 width given.
             Using _Bm As New Bitmap(100, 50)
@@ -68,8 +68,8 @@ Partial Public Class TalriTro
                             _sz = _g.MeasureString("平", _Ftn, 100, _SF)
                             ' The single-glyph labels (era, weekday, AM) get 90% of one full-width
                             ' glyph, and every label gets 95% of its height.
-                            _YHikaku_w = CInt(_sz.Width * 0.9)
-                            _YHikaku_h = CInt(_sz.Height * 0.95)
+                            _GenHikaku_w = CInt(_sz.Width * 0.9)
+                            _GenHikaku_h = CInt(_sz.Height * 0.95)
                             'Y2Hikaku
                             _sz = _g.MeasureString("0000", _Ftn, 100, _SF)
                             ' Digit fields get 10% extra over the measured text; for example, a
@@ -77,10 +77,10 @@ Partial Public Class TalriTro
                             _Y2Hikaku_w = CInt(_sz.Width * 1.1)
                             'Hikaku
                             _sz = _g.MeasureString("00", _Ftn, 100, _SF)
-                            _Sep_w = CInt(_sz.Width * 1.1)
+                            _Hikaku_w = CInt(_sz.Width * 1.1)
                             'Sep
                             _sz = _g.MeasureString("/", _Ftn, 100, _SF)
-                            _PlusHikaku_w = CInt(_sz.Width * 0.9)
+                            _Sep_w = CInt(_sz.Width * 0.9)
                             'TSep
                             _sz = _g.MeasureString(":", _Ftn, 100, _SF)
                             _TSep_w = CInt(_sz.Width * 0.9)
@@ -90,26 +90,26 @@ Partial Public Class TalriTro
             End Using
 
             'サイズセット
-            _LD_Gen.Size = New Size(_YHikaku_w, _YHikaku_h)
+            _LD_Gen.Size = New Size(_GenHikaku_w, _GenHikaku_h)
             ' Only a Western year with _YLen = 4 gets the four-digit width; era years and
             ' two-digit years share the two-digit field width.
             If _CurGen = "西" AndAlso _YLen = 4 Then
-                _LD_Y.Size = New Size(_Y2Hikaku_w, _YHikaku_h)
+                _LD_Y.Size = New Size(_Y2Hikaku_w, _GenHikaku_h)
             Else
-                _LD_Y.Size = New Size(_Sep_w, _YHikaku_h)
+                _LD_Y.Size = New Size(_Hikaku_w, _GenHikaku_h)
             End If
-            _LD_Sep1.Size = New Size(_PlusHikaku_w, _YHikaku_h)
-            _LD_M.Size = New Size(_Sep_w, _YHikaku_h)
-            _LD_Sep2.Size = New Size(_PlusHikaku_w, _YHikaku_h)
-            _LD_D.Size = New Size(_Sep_w, _YHikaku_h)
-            _LD_Yobi.Size = New Size(_YHikaku_w, _YHikaku_h)
-            _LT_Plus.Size = New Size(_PlusHikaku_w, _YHikaku_h)
-            _LT_AM.Size = New Size(_YHikaku_w, _YHikaku_h)
-            _LT_H.Size = New Size(_Sep_w, _YHikaku_h)
-            _LT_Sep1.Size = New Size(_TSep_w, _YHikaku_h)
-            _LT_M.Size = New Size(_Sep_w, _YHikaku_h)
-            _LT_Sep2.Size = New Size(_TSep_w, _YHikaku_h)
-            _LT_S.Size = New Size(_Sep_w, _YHikaku_h)
+            _LD_Sep1.Size = New Size(_Sep_w, _GenHikaku_h)
+            _LD_M.Size = New Size(_Hikaku_w, _GenHikaku_h)
+            _LD_Sep2.Size = New Size(_Sep_w, _GenHikaku_h)
+            _LD_D.Size = New Size(_Hikaku_w, _GenHikaku_h)
+            _LD_Yobi.Size = New Size(_GenHikaku_w, _GenHikaku_h)
+            _LT_Plus.Size = New Size(_Sep_w, _GenHikaku_h)
+            _LT_AM.Size = New Size(_GenHikaku_w, _GenHikaku_h)
+            _LT_H.Size = New Size(_Hikaku_w, _GenHikaku_h)
+            _LT_Sep1.Size = New Size(_TSep_w, _GenHikaku_h)
+            _LT_M.Size = New Size(_Hikaku_w, _GenHikaku_h)
+            _LT_Sep2.Size = New Size(_TSep_w, _GenHikaku_h)
+            _LT_S.Size = New Size(_Hikaku_w, _GenHikaku_h)
 
             'ビジブルセット
             _LD_Gen.Visible = False
