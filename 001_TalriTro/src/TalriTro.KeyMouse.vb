@@ -18,21 +18,21 @@ Partial Public Class TalriTro
             If Me.Name <> _MeName OrElse _AlwWork = False Then Exit Sub
             Select Case e.vkCode
                 ' Enter only raises the value event and leaves the value as is.
-                Case 13 'VK_RETURN Enter
+                Case Keys.Enter
                     _VCEvent()
-                Case 39 'VK_RIGHT : 右矢印
+                Case Keys.Right
                     '右へ
                     If _CurCtrl IsNot Nothing Then
                         _CurPos += 1
                         _CurPosChg()
                     End If
-                Case 37 'VK_LEFT : 左矢印
+                Case Keys.Left
                     '左へ
                     If _CurCtrl IsNot Nothing Then
                         _CurPos -= 1
                         _CurPosChg()
                     End If
-                Case 38 'VK_UP : 上矢印
+                Case Keys.Up
                     'プラス
                     If _CurCtrl IsNot Nothing Then
                         Select Case _CurCtrl.Name
@@ -116,7 +116,7 @@ Partial Public Class TalriTro
                         _SetVal()
                         _VCEvent()
                     End If
-                Case 40  'VK_DOWN : 下矢印
+                Case Keys.Down
                     'マイナス
                     If _CurCtrl IsNot Nothing Then
                         Select Case _CurCtrl.Name
@@ -184,7 +184,7 @@ Partial Public Class TalriTro
                 ' Letter keys pick an era directly and move the focus to the era label. 明, 大 and 昭
                 ' clear the date, while 平, 令 and 西 set it to today. Virtual-key codes for letters
                 ' equal their upper-case ASCII codes, so Shift makes no difference.
-                Case 77  'VK_M : エム
+                Case Keys.M
                     _CurGen = "明"
                     _CurDt = _NullDate
                     ' The focus must change first, because _ValChg writes into _CurCtrl.
@@ -194,7 +194,7 @@ Partial Public Class TalriTro
                         _Resize()
                     End If
                     _PrvGen = _CurGen
-                Case 84  'VK_T : ティー
+                Case Keys.T
                     _CurGen = "大"
                     _CurDt = _NullDate
                     _CurCtrlChg(_LD_Gen)
@@ -203,7 +203,7 @@ Partial Public Class TalriTro
                         _Resize()
                     End If
                     _PrvGen = _CurGen
-                Case 83  'VK_S : エス
+                Case Keys.S
                     _CurGen = "昭"
                     _CurDt = _NullDate
                     _CurCtrlChg(_LD_Gen)
@@ -212,7 +212,7 @@ Partial Public Class TalriTro
                         _Resize()
                     End If
                     _PrvGen = _CurGen
-                Case 72  'VK_H : エイチ
+                Case Keys.H
                     _CurGen = "平"
                     _CurDt = Today
                     _CurCtrlChg(_LD_Gen)
@@ -221,7 +221,7 @@ Partial Public Class TalriTro
                         _Resize()
                     End If
                     _PrvGen = _CurGen
-                Case 82  'VK_R : アール
+                Case Keys.R
                     _CurGen = "令"
                     _CurDt = Today
                     _CurCtrlChg(_LD_Gen)
@@ -230,7 +230,7 @@ Partial Public Class TalriTro
                         _Resize()
                     End If
                     _PrvGen = _CurGen
-                Case 71  'VK_G : ジー
+                Case Keys.G
                     _CurGen = "西"
                     _CurDt = Today
                     _CurCtrlChg(_LD_Gen)
@@ -239,7 +239,7 @@ Partial Public Class TalriTro
                         _Resize()
                     End If
                     _PrvGen = _CurGen
-                Case 78  'VK_N : エヌ
+                Case Keys.N
                     ' N clears both the era and the date. The empty era is not part of the Up/Down
                     ' cycle.
                     _CurGen = ""
