@@ -360,7 +360,7 @@ Partial Public Class TalriTro
         Try
             ' RectangleToScreen needs a live control, so events that arrive after disposal stop
             ' here.
-            If IsNothing(Me) OrElse Me.IsDisposed Then Exit Sub
+            If Me.IsDisposed Then Exit Sub
             'コントロール上にマウスがあるかチェック
             _MeRect = RectangleToScreen(New Rectangle(0, 0, Me.Width, Me.Height))
             If _MeRect.Contains(e.point) Then
@@ -388,10 +388,8 @@ Partial Public Class TalriTro
     'マウスクリック
     Private Sub _LD_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _LD_Gen.MouseDown, _LD_D.MouseDown, _LD_M.MouseDown, _LD_Y.MouseDown, _LT_AM.MouseDown, _LT_S.MouseDown, _LT_M.MouseDown, _LT_H.MouseDown, _LT_Plus.MouseDown
         Try
-            Dim ctrl As Label
-            ctrl = DirectCast(sender, Label)
             ' A click makes the label current, and later arrow keys act on it.
-            _CurCtrlChg(ctrl)
+            _CurCtrlChg(DirectCast(sender, Label))
         Catch ex As Exception
             _LogOut(ex)
         End Try

@@ -449,12 +449,10 @@ Partial Public Class TalriTro
             ' _CurCtrl is set only by the Opening handlers, so a click arriving before any menu
             ' has opened is ignored.
             If _CurCtrl Is Nothing Then Exit Sub
-            Dim _MI As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
             ' The value is the menu item's name minus its first six characters, so "_MI_D_07"
             ' gives "07" and "_MI_T_45" gives "45". Renaming an item breaks this unless it keeps a
             ' six-character prefix followed by the two-digit value.
-            Dim _Val As String = _MI.Name.Substring(6)
-            _CurCtrl.Text = _Val
+            _CurCtrl.Text = DirectCast(sender, ToolStripMenuItem).Name.Substring(6)
             _MakeDate()
             _SetVal()
         Catch ex As Exception

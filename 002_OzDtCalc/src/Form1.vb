@@ -167,8 +167,6 @@ Public Class Form1
     '------------------
     Private Sub _B_Do_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _B_Do.Click
 
-        Dim RTO_Date As Long
-
         ' 年月日が数値ではない項目がある場合、処理終了
         If IsNumeric(_UD_Y.Text) = False OrElse _
            IsNumeric(_UD_M.Text) = False OrElse _
