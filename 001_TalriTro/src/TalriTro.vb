@@ -25,10 +25,10 @@ Partial Public Class TalriTro
         End Get
         Set(ByVal value As Date)
             Try
-                ' Nothing here is the default Date. It is stored as 1900/01/01, which _SetVal
+                ' Nothing here is the default Date. It is stored as _NullDate, which _SetVal
                 ' shows as zeros.
                 If value = Nothing Then
-                    _CurDt = DateValue("1900/01/01 00:00:00")
+                    _CurDt = _NullDate
 
                 Else
                     _CurDt = value
