@@ -144,8 +144,8 @@ Partial Public Class TalriTro
             _MI_T_46.Visible = True
             _MI_T_47.Visible = True
             _MI_T_48.Visible = True
-            _MI_T_09.Visible = True
-            _MI_T_40.Visible = True
+            _MI_T_49.Visible = True
+            _MI_T_50.Visible = True
             _MI_T_51.Visible = True
             _MI_T_52.Visible = True
             _MI_T_53.Visible = True

@@ -481,8 +481,6 @@ Partial Public Class TalriTro
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         Try
-            _LD_Gen.Text = ""
-            _LD_Yobi.Text = ""
             _CurGen = ""
             _LD_Gen.Text = ""
             _LD_Y.Text = "2000"
