@@ -187,7 +187,7 @@ Partial Public Class TalriTro
         '_CMS_AM
         '
         Me._CMS_AM.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._MI_AM, Me._MI_PM})
-        Me._CMS_AM.Name = "_CMS_Time"
+        Me._CMS_AM.Name = "_CMS_AM"
         Me._CMS_AM.Size = New System.Drawing.Size(88, 48)
         '
         '_MI_AM
@@ -204,13 +204,13 @@ Partial Public Class TalriTro
         '
         '_CMS_Cal
         '
-        Me._CMS_Cal.Name = "_CMS_Time"
+        Me._CMS_Cal.Name = "_CMS_Cal"
         Me._CMS_Cal.Size = New System.Drawing.Size(61, 4)
         '
         '_CMS_Day
         '
         Me._CMS_Day.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._MI_Null, Me._Sep1, Me._MI_Sub_1M_CV, Me._MI_Sub_1M_TD, Me._MI_Sub_1W_CV, Me._MI_Sub_1W_TD, Me._MI_Sub_1D_CV, Me._MI_Sub_1D_TD, Me._Sep2, Me._MI_Today, Me._Sep3, Me._MI_Add_1D_TD, Me._MI_Add_1D_CV, Me._MI_Add_1W_TD, Me._MI_Add_1W_CV, Me._MI_Add_1M_TD, Me._MI_Add_1M_CV, Me._Sep5, Me._MI_D_00P, Me._MI_D_10P, Me._MI_D_20P, Me._MI_D_30P})
-        Me._CMS_Day.Name = "CMS"
+        Me._CMS_Day.Name = "_CMS_Day"
         Me._CMS_Day.Size = New System.Drawing.Size(143, 424)
         '
         '_MI_Null
@@ -534,7 +534,7 @@ Partial Public Class TalriTro
         '_CMS_Gen
         '
         Me._CMS_Gen.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._MI_M, Me._MI_T, Me._MI_S, Me._MI_H, Me._MI_R, Me._MI_G})
-        Me._CMS_Gen.Name = "CMS"
+        Me._CMS_Gen.Name = "_CMS_Gen"
         Me._CMS_Gen.Size = New System.Drawing.Size(153, 158)
         '
         '_MI_M
@@ -576,7 +576,7 @@ Partial Public Class TalriTro
         '_CMS_Plus
         '
         Me._CMS_Plus.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._MI_Next, Me._MI_SelDt, Me._MI_Prev})
-        Me._CMS_Plus.Name = "_CMS_Time"
+        Me._CMS_Plus.Name = "_CMS_Plus"
         Me._CMS_Plus.Size = New System.Drawing.Size(105, 70)
         '
         '_MI_Next
