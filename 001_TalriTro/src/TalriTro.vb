@@ -53,8 +53,7 @@ Partial Public Class TalriTro
         Set(ByVal value As Color)
             Try
                 ' Transparent is ignored, and the previous colour is kept.
-                If value = Color.Transparent Then
-                Else
+                If value <> Color.Transparent Then
                     _BCol = value
                     _FLP.BackColor = _BCol
                 End If
