@@ -871,13 +871,8 @@ Partial Public Class TalriTro
         Catch ex As Exception
             _LogOut(ex)
             ' Any failure returns an empty era mark.
-            GoTo notfound
+            Return ""
         End Try
-
-        Exit Function
-
-notfound:
-        Return ""
     End Function
 
 
@@ -921,12 +916,9 @@ notfound:
 
         Catch ex As Exception
             _LogOut(ex)
-            GoTo notfound
+            ' On failure the function returns 0.
+            Return 0
         End Try
-
-        Exit Function
-' On failure the function returns its default value, 0.
-notfound:
     End Function
 
 End Class
