@@ -9,8 +9,8 @@ Partial Public Class TalriTro
     Private WithEvents _Hook As MyKeyMouseHook = New MyKeyMouseHook
 
     Public Event ValueChanged As ValueChangedEventHandler
-    Public Event MouseEnter As MouseEnterEventHandler
-    Public Event MouseLeave As MouseLeaveEventHandler
+    Public Shadows Event MouseEnter As MouseEnterEventHandler
+    Public Shadows Event MouseLeave As MouseLeaveEventHandler
 #End Region
 
 #Region "コントロール特有のプロパティ"
